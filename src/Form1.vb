@@ -29,7 +29,7 @@ Public Class Form1
             End If
             mnuShowKelvin.Checked = Value
             ' Run this after the height changes, because the region is built from the current
-            ' Width and Height.
+            ' client size (Mono keeps a 3 px frame out of Width and Height when ShowIcon is False).
             RoundCorners()
         End Set
     End Property
@@ -214,12 +214,12 @@ Public Class Form1
             ' The rectangle side is the arc's diameter, so each corner has a 10 px radius. Arcs go
             ' clockwise from the top-left, starting at 180, -90, 0 and 90 degrees.
             .AddArc(New Rectangle(0, 0, radius, radius), 180, 90)
-            .AddLine(radius, 0, Me.Width - radius, 0)
-            .AddArc(New Rectangle(Me.Width - radius, 0, radius, radius), -90, 90)
-            .AddLine(Me.Width, radius, Me.Width, Me.Height - radius)
-            .AddArc(New Rectangle(Me.Width - radius, Me.Height - radius, radius, radius), 0, 90)
-            .AddLine(Me.Width - radius, Me.Height, radius, Me.Height)
-            .AddArc(New Rectangle(0, Me.Height - radius, radius, radius), 90, 90)
+            .AddLine(radius, 0, Me.ClientSize.Width - radius, 0)
+            .AddArc(New Rectangle(Me.ClientSize.Width - radius, 0, radius, radius), -90, 90)
+            .AddLine(Me.ClientSize.Width, radius, Me.ClientSize.Width, Me.ClientSize.Height - radius)
+            .AddArc(New Rectangle(Me.ClientSize.Width - radius, Me.ClientSize.Height - radius, radius, radius), 0, 90)
+            .AddLine(Me.ClientSize.Width - radius, Me.ClientSize.Height, radius, Me.ClientSize.Height)
+            .AddArc(New Rectangle(0, Me.ClientSize.Height - radius, radius, radius), 90, 90)
             .CloseFigure()
             Me.Region = New Region(path)
         End With
