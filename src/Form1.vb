@@ -221,8 +221,11 @@ Public Class Form1
             .AddLine(Me.ClientSize.Width - radius, Me.ClientSize.Height, radius, Me.ClientSize.Height)
             .AddArc(New Rectangle(0, Me.ClientSize.Height - radius, radius, radius), 90, 90)
             .CloseFigure()
+            Dim oldRegion As Region = Me.Region
             Me.Region = New Region(path)
+            If oldRegion IsNot Nothing Then oldRegion.Dispose()
         End With
+        path.Dispose()
     End Sub
 
 #End Region
