@@ -41,7 +41,7 @@ Partial Class Form1
         Me.KorkToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.LeatherToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.BrownBrickToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
-        Me.RedlineToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.RedTileToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.GrayBrickToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.ClayMudToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.Label5 = New System.Windows.Forms.Label()
@@ -150,7 +150,7 @@ Partial Class Form1
         '
         'mnuBackground
         '
-        Me.mnuBackground.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.DefaultToolStripMenuItem, Me.BeigeToolStripMenuItem, Me.KorkToolStripMenuItem, Me.LeatherToolStripMenuItem, Me.BrownBrickToolStripMenuItem, Me.RedlineToolStripMenuItem, Me.GrayBrickToolStripMenuItem, Me.ClayMudToolStripMenuItem})
+        Me.mnuBackground.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.DefaultToolStripMenuItem, Me.BeigeToolStripMenuItem, Me.KorkToolStripMenuItem, Me.LeatherToolStripMenuItem, Me.BrownBrickToolStripMenuItem, Me.RedTileToolStripMenuItem, Me.GrayBrickToolStripMenuItem, Me.ClayMudToolStripMenuItem})
         Me.mnuBackground.ForeColor = System.Drawing.Color.White
         Me.mnuBackground.Name = "mnuBackground"
         Me.mnuBackground.Size = New System.Drawing.Size(152, 22)
@@ -191,12 +191,12 @@ Partial Class Form1
         Me.BrownBrickToolStripMenuItem.Size = New System.Drawing.Size(152, 22)
         Me.BrownBrickToolStripMenuItem.Text = "Brown Brick"
         '
-        'RedlineToolStripMenuItem
+        'RedTileToolStripMenuItem
         '
-        Me.RedlineToolStripMenuItem.ForeColor = System.Drawing.Color.White
-        Me.RedlineToolStripMenuItem.Name = "RedlineToolStripMenuItem"
-        Me.RedlineToolStripMenuItem.Size = New System.Drawing.Size(152, 22)
-        Me.RedlineToolStripMenuItem.Text = "Red Tile"
+        Me.RedTileToolStripMenuItem.ForeColor = System.Drawing.Color.White
+        Me.RedTileToolStripMenuItem.Name = "RedTileToolStripMenuItem"
+        Me.RedTileToolStripMenuItem.Size = New System.Drawing.Size(152, 22)
+        Me.RedTileToolStripMenuItem.Text = "Red Tile"
         '
         'GrayBrickToolStripMenuItem
         '
@@ -271,7 +271,7 @@ Partial Class Form1
     Friend WithEvents KorkToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents LeatherToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents BrownBrickToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents RedlineToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents RedTileToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents GrayBrickToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ClayMudToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
 

@@ -273,7 +273,7 @@ Public Class Form1
         ApplyBackground(bg)
     End Sub
 
-    Private Sub RedlineToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RedlineToolStripMenuItem.Click
+    Private Sub RedTileToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RedTileToolStripMenuItem.Click
         Dim bg As Image = My.Resources.redtile
         Default_Background_Name = "redtile"
         ApplyBackground(bg)
