@@ -9,7 +9,7 @@ Public Class Form1
     Private dragging As Boolean
     Private fmt As String = "0.00"
     Private Default_Background As Image
-    Private Default_Background_Name As String = "default"
+    Private Background_Name As String = "default"
 
 #Region "Properties"
 
@@ -117,7 +117,7 @@ Public Class Form1
     ''' and rebuilds the rounded region, so it has to run here too, not only from the menu.
     ''' </summary>
     Private Sub Form1_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        Default_Background_Name = GetSetting(Application.ProductName, Me.Name, "background", Default_Background_Name)
+        Background_Name = GetSetting(Application.ProductName, Me.Name, "background", Background_Name)
         Me.Top = CInt(GetSetting(Application.ProductName, Me.Name, "top", Me.Top))
         Me.Left = CInt(GetSetting(Application.ProductName, Me.Name, "left", Me.Left))
         ' The value is stored as CStr(True) or CStr(False), so "True" or "False" converts back to
@@ -129,15 +129,15 @@ Public Class Form1
         ' A stored name other than "default" is looked up by resource name. The strings saved by
         ' the background menu handlers must match the names in My.Resources.
         ApplyBackground( _
-            If(Default_Background_Name = "default", Default_Background, _
-            CType(My.Resources.ResourceManager.GetObject(Default_Background_Name), Image)))
+            If(Background_Name = "default", Default_Background, _
+            CType(My.Resources.ResourceManager.GetObject(Background_Name), Image)))
     End Sub
 
     Private Sub Form1_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         SaveSetting(Application.ProductName, Me.Name, "top", CStr(Me.Top))
         SaveSetting(Application.ProductName, Me.Name, "left", CStr(Me.Left))
         SaveSetting(Application.ProductName, Me.Name, "ShowKelvin", CStr(ShowKelvin))
-        SaveSetting(Application.ProductName, Me.Name, "background", Default_Background_Name)
+        SaveSetting(Application.ProductName, Me.Name, "background", Background_Name)
     End Sub
 
     ''' <summary>
@@ -243,7 +243,7 @@ Public Class Form1
         Dim bg As Image = Default_Background
         ' "default" is the marker Form1_Load checks to use the designer image instead of a
         ' resource.
-        Default_Background_Name = "default"
+        Background_Name = "default"
         ApplyBackground(bg)
     End Sub
 
@@ -251,43 +251,43 @@ Public Class Form1
         Dim bg As Image = My.Resources.beige
         ' Each saved name must equal the resource name, because Form1_Load reloads it with
         ' GetObject.
-        Default_Background_Name = "beige"
+        Background_Name = "beige"
         ApplyBackground(bg)
     End Sub
 
     Private Sub KorkToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles KorkToolStripMenuItem.Click
         Dim bg As Image = My.Resources.kork
-        Default_Background_Name = "kork"
+        Background_Name = "kork"
         ApplyBackground(bg)
     End Sub
 
     Private Sub LeatherToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LeatherToolStripMenuItem.Click
         Dim bg As Image = My.Resources.leather
-        Default_Background_Name = "leather"
+        Background_Name = "leather"
         ApplyBackground(bg)
     End Sub
 
     Private Sub BrownBrickToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BrownBrickToolStripMenuItem.Click
         Dim bg As Image = My.Resources.brown_brick
-        Default_Background_Name = "brown_brick"
+        Background_Name = "brown_brick"
         ApplyBackground(bg)
     End Sub
 
     Private Sub RedTileToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RedTileToolStripMenuItem.Click
         Dim bg As Image = My.Resources.redtile
-        Default_Background_Name = "redtile"
+        Background_Name = "redtile"
         ApplyBackground(bg)
     End Sub
 
     Private Sub GrayBrickToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles GrayBrickToolStripMenuItem.Click
         Dim bg As Image = My.Resources.grey_brick
-        Default_Background_Name = "grey_brick"
+        Background_Name = "grey_brick"
         ApplyBackground(bg)
     End Sub
 
     Private Sub ClayMudToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ClayMudToolStripMenuItem.Click
         Dim bg As Image = My.Resources.claymud
-        Default_Background_Name = "claymud"
+        Background_Name = "claymud"
         ApplyBackground(bg)
     End Sub
 End Class
