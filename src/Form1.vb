@@ -181,15 +181,11 @@ Public Class Form1
                 posx = 0
             ElseIf posx + w > Screen.PrimaryScreen.Bounds.Width Then
                 posx = Screen.PrimaryScreen.Bounds.Width - w
-            Else
-                posx = posx
             End If
             If posy < 0 Then
                 posy = 0
             ElseIf posy + h > Screen.PrimaryScreen.Bounds.Height Then
                 posy = Screen.PrimaryScreen.Bounds.Height - h
-            Else
-                posy = posy
             End If
             Me.Left = posx
             Me.Top = posy
