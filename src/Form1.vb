@@ -236,54 +236,46 @@ Public Class Form1
     End Sub
 
     Private Sub DefaultToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DefaultToolStripMenuItem.Click
-        Dim bg As Image = Default_Background
         ' "default" is the marker Form1_Load checks to use the designer image instead of a
         ' resource.
         Background_Name = "default"
-        ApplyBackground(bg)
+        ApplyBackground(Default_Background)
     End Sub
 
     Private Sub BeigeToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BeigeToolStripMenuItem.Click
-        Dim bg As Image = My.Resources.beige
         ' Each saved name must equal the resource name, because Form1_Load reloads it with
         ' GetObject.
         Background_Name = "beige"
-        ApplyBackground(bg)
+        ApplyBackground(My.Resources.beige)
     End Sub
 
     Private Sub KorkToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles KorkToolStripMenuItem.Click
-        Dim bg As Image = My.Resources.kork
         Background_Name = "kork"
-        ApplyBackground(bg)
+        ApplyBackground(My.Resources.kork)
     End Sub
 
     Private Sub LeatherToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LeatherToolStripMenuItem.Click
-        Dim bg As Image = My.Resources.leather
         Background_Name = "leather"
-        ApplyBackground(bg)
+        ApplyBackground(My.Resources.leather)
     End Sub
 
     Private Sub BrownBrickToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BrownBrickToolStripMenuItem.Click
-        Dim bg As Image = My.Resources.brown_brick
         Background_Name = "brown_brick"
-        ApplyBackground(bg)
+        ApplyBackground(My.Resources.brown_brick)
     End Sub
 
     Private Sub RedTileToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RedTileToolStripMenuItem.Click
-        Dim bg As Image = My.Resources.redtile
         Background_Name = "redtile"
-        ApplyBackground(bg)
+        ApplyBackground(My.Resources.redtile)
     End Sub
 
     Private Sub GrayBrickToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles GrayBrickToolStripMenuItem.Click
-        Dim bg As Image = My.Resources.grey_brick
         Background_Name = "grey_brick"
-        ApplyBackground(bg)
+        ApplyBackground(My.Resources.grey_brick)
     End Sub
 
     Private Sub ClayMudToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ClayMudToolStripMenuItem.Click
-        Dim bg As Image = My.Resources.claymud
         Background_Name = "claymud"
-        ApplyBackground(bg)
+        ApplyBackground(My.Resources.claymud)
     End Sub
 End Class
